@@ -1,0 +1,165 @@
+Public Class editReminderForm
+
+    Private Sub editReminderCancelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles editReminderCancelButton.Click
+        Me.Close()
+    End Sub
+
+    Private Sub editReminderForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        initEditReminderForm()
+
+    End Sub
+
+    Private Sub editReminderVariableDateCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles editReminderVariableDateCheckBox.CheckedChanged
+        If editReminderVariableDateCheckBox.Checked Then
+            editReminderDatePicker.Enabled = False
+            ' Index 0 ("Chaque mois") means monthly repeat; any named month means yearly. The
+            ' repeat combo is locked because its value follows from this choice.
+            If editReminderVariableMonthCombo.SelectedIndex = 0 Then
+                editReminderRepeatCombo.SelectedIndex = 2 'chaque mois
+            Else
+                editReminderRepeatCombo.SelectedIndex = 1 'chaque annee
+            End If
+            editReminderRepeatCombo.Enabled = False
+            editReminderVariableRankCombo.Enabled = True
+            editReminderVariableMonthCombo.Enabled = True
+            editReminderVariableWeekDayCombo.Enabled = True
+            endOfMonthBox.Visible = False
+
+        Else
+            editReminderDatePicker.Enabled = True
+            editReminderRepeatCombo.Enabled = True
+            editReminderVariableRankCombo.Enabled = False
+            editReminderVariableMonthCombo.Enabled = False
+            editReminderVariableWeekDayCombo.Enabled = False
+            ' Checking the box always hides endOfMonthBox; unchecking leaves its visibility to
+            ' checkValidEndOfMonth.
+            checkValidEndOfMonth()
+        End If
+        updateNoticeRecallMax()
+    End Sub
+
+    Private Sub editReminderRepeatCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles editReminderRepeatCombo.SelectedIndexChanged
+        checkValidEndOfMonth()
+        updateNoticeRecallMax()
+        Select Case editReminderRepeatCombo.SelectedIndex
+            Case 0, 1
+                'une fois ou chaque annee
+                editReminderVariableMonthCombo.SelectedIndex = editReminderDatePicker.Value.Month
+            Case 2
+                editReminderVariableMonthCombo.SelectedIndex = 0
+
+        End Select
+    End Sub
+
+    Private Sub endOfMonthCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles endOfMonthCheckBox.CheckedChanged
+        If endOfMonthCheckBox.Checked Then
+            Dim daysInMonth As Integer = Date.DaysInMonth(editReminderDatePicker.Value.Year, editReminderDatePicker.Value.Month)
+            ' This is the offset from the month's last day, so the 28th of a 30-day month gives 2.
+            ' Setting Value raises ValueChanged, which rebuilds the same date in the picker.
+            endOfMonthUpDown.Value = daysInMonth - editReminderDatePicker.Value.Day
+            endOfMonthUpDown.Enabled = True
+        Else
+            endOfMonthUpDown.Enabled = False
+        End If
+    End Sub
+
+    Private Sub editReminderText_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles editReminderText.TextChanged
+        ' Text made only of spaces keeps Save disabled.
+        If Len(Trim(editReminderText.Text)) > 0 Then
+            editReminderSaveButton.Enabled = True
+        Else
+            editReminderSaveButton.Enabled = False
+        End If
+    End Sub
+
+    Private Sub editReminderSaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles editReminderSaveButton.Click
+
+
+        ' Only a one-time reminder with a fixed date is refused once its date plus the extra
+        ' display days is past. For example, a date 3 days ago with 5 extra days is still saved.
+        ' Repeating or variable reminders are always saved.
+        If editReminderDatePicker.Value.Date.AddDays(editReminderRecallUpDown.Value) < Now().Date Then
+            If (Not editReminderVariableDateCheckBox.Checked) And editReminderRepeatCombo.SelectedIndex = 0 Then
+                MsgBox("La date d'affichage choisie est dépassée, ce pense-bête ne sera pas enregistré.")
+                Exit Sub
+            End If
+        End If
+        ' Zero saves a new reminder and offers to add another; any other value updates the
+        ' existing one.
+        If editReminderContext = 0 Then
+            saveNewReminder()
+            If MsgBox("Le pense-bête a bien été enregistré." & vbNewLine & _
+                      "Voulez-vous ajouter un autre pense-bête?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                initEditReminderForm()
+            Else
+                Me.Close()
+            End If
+        Else
+            updateReminder()
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub editReminderDatePicker_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles editReminderDatePicker.ValueChanged
+        checkValidEndOfMonth()
+        ' Index 0 is "Chaque mois", so Month 1 to 12 lands on Janvier to Décembre.
+        editReminderVariableMonthCombo.SelectedIndex = editReminderDatePicker.Value.Month
+        ' DayOfWeek counts from Sunday = 0, the same order as the list. "Jour ouvré" (index 7) is
+        ' never picked here.
+        editReminderVariableWeekDayCombo.SelectedIndex = editReminderDatePicker.Value.DayOfWeek
+        If editReminderDatePicker.Value.Day <= (Date.DaysInMonth(editReminderDatePicker.Value.Year, editReminderDatePicker.Value.Month) - 7) Then
+            ' A day in the last 7 days of the month maps to "Le dernier" (index 4). Otherwise the
+            ' rank is the week of the month: day 15 of a 31-day month gives Ceiling(15/7) - 1 = 2,
+            ' "Le troisième".
+            editReminderVariableRankCombo.SelectedIndex = Math.Ceiling(editReminderDatePicker.Value.Day / 7) - 1
+        Else
+            editReminderVariableRankCombo.SelectedIndex = 4
+        End If
+    End Sub
+
+    Private Sub editReminderVariableMonthCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles editReminderVariableMonthCombo.SelectedIndexChanged
+        updateNoticeRecallMax()
+    End Sub
+
+    Private Sub endOfMonthUpDown_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles endOfMonthUpDown.ValueChanged
+        Dim m As Byte = editReminderDatePicker.Value.Month
+        Dim y As Integer = editReminderDatePicker.Value.Year
+        Dim d As Byte = Date.DaysInMonth(y, m) - endOfMonthUpDown.Value
+        ' This is the day that lies endOfMonthUpDown days before the month's end. With 31 days and
+        ' a value of 2, that gives the 29th.
+        editReminderDatePicker.Value = CDate(d & "/" & m & "/" & y)
+    End Sub
+
+    ''' <summary>
+    ''' This caps the advance and extra display days by period: weekly 3, monthly 10, yearly or once
+    ''' 60. NumericUpDown pulls a larger current Value down to the new Maximum.
+    ''' </summary>
+    Private Sub updateNoticeRecallMax()
+        If editReminderVariableDateCheckBox.Checked Then
+            If editReminderVariableMonthCombo.SelectedIndex = 0 Then
+                'variable month Then
+                editReminderAdvanceDisplayCount.Maximum = 10
+                editReminderRecallUpDown.Maximum = 10
+            Else
+                'variable year Then
+                editReminderAdvanceDisplayCount.Maximum = 60
+                editReminderRecallUpDown.Maximum = 60
+            End If
+        Else ' un evt occasionnel n'As pas de date variable
+            Select Case editReminderRepeatCombo.SelectedIndex
+                Case 0, 1
+                    'une fois ou chaque annee
+                    editReminderAdvanceDisplayCount.Maximum = 60
+                    editReminderRecallUpDown.Maximum = 60
+                Case 2
+                    'chaque mois
+                    editReminderAdvanceDisplayCount.Maximum = 10
+                    editReminderRecallUpDown.Maximum = 10
+                Case 3
+                    'chaque semaine
+                    editReminderAdvanceDisplayCount.Maximum = 3
+                    editReminderRecallUpDown.Maximum = 3
+            End Select
+        End If
+    End Sub
+End Class
