@@ -129,4 +129,38 @@ Public Class editBirthdayForm
             End If
         End If
     End Sub
+
+    ''' <summary>
+    ''' The birthday ("B") or other anniversary ("E") that the form describes: every year on the
+    ''' day and month of targetDatePicker, its year 0 when unknown.
+    ''' </summary>
+    Private Function birthdayFromForm() As remindRecord
+        Dim r As remindRecord
+        If birthdayRadioButton.Checked Then r.recType = "B" Else r.recType = "E"
+        r.dateType = 1
+        r.repeat = 1
+        r.Day = targetDatePicker.Value.Day
+        r.Month = targetDatePicker.Value.Month
+        r.Year = YearUpDown.Value
+        r.notice = NoticeUpDown.Value
+        r.recall = RecallUpDown.Value
+        r.Text = birthdayText.Text
+        r.skipUntil = noPostponement
+        r.targetDate = computeReminderTargetDate(r, Now.Date)
+        Return r
+    End Function
+
+    Private Sub saveNewBirthday()
+        Dim r As remindRecord = birthdayFromForm()
+        r.index = tableReminders.Count
+        tableReminders.Add(r)
+        saveRemindersOnDisk()
+    End Sub
+
+    Private Sub updateBirthday()
+        Dim r As remindRecord = birthdayFromForm()
+        r.index = selectedReminderIndex
+        tableReminders(selectedReminderIndex) = r
+        saveRemindersOnDisk()
+    End Sub
 End Class

@@ -162,4 +162,102 @@ Public Class editReminderForm
             End Select
         End If
     End Sub
+
+    ''' <summary>
+    ''' Fills the form for a new reminder (editReminderContext 0) or with
+    ''' tableReminders(selectedReminderIndex). The fixed-date controls are set first, because the
+    ''' variable-date and end-of-month boxes read and reset them when they are ticked.
+    ''' </summary>
+    Private Sub initEditReminderForm()
+        Dim r As remindRecord
+        If editReminderContext = 0 Then
+            r.Text = ""
+            r.dateType = 1
+            r.targetDate = selectedDay
+        Else
+            r = tableReminders(selectedReminderIndex)
+        End If
+        editReminderText.Text = r.Text
+        editReminderSaveButton.Enabled = Len(Trim(editReminderText.Text)) > 0
+        editReminderVariableDateCheckBox.Checked = False
+        endOfMonthCheckBox.Checked = False
+        editReminderDatePicker.Value = r.targetDate
+        editReminderRepeatCombo.SelectedIndex = r.repeat
+        If r.dateType = 2 Then
+            editReminderVariableDateCheckBox.Checked = True
+            editReminderVariableRankCombo.SelectedIndex = r.Day
+            editReminderVariableWeekDayCombo.SelectedIndex = r.weekDay
+            editReminderVariableMonthCombo.SelectedIndex = r.Month
+        ElseIf r.dateType = 3 Then
+            endOfMonthCheckBox.Checked = True
+            endOfMonthUpDown.Value = r.Day
+        End If
+        editReminderAdvanceDisplayCount.Value = r.notice
+        editReminderRecallUpDown.Value = r.recall
+    End Sub
+
+    ''' <summary>
+    ''' The end-of-month box is offered only for a fixed date repeated every year or every month
+    ''' that lies within endOfMonthUpDown's reach of the month's end; otherwise it is hidden and
+    ''' unticked.
+    ''' </summary>
+    Private Sub checkValidEndOfMonth()
+        Dim d As Date = editReminderDatePicker.Value
+        If Not editReminderVariableDateCheckBox.Checked _
+        And (editReminderRepeatCombo.SelectedIndex = 1 Or editReminderRepeatCombo.SelectedIndex = 2) _
+        And Date.DaysInMonth(d.Year, d.Month) - d.Day <= endOfMonthUpDown.Maximum Then
+            endOfMonthBox.Visible = True
+        Else
+            endOfMonthBox.Visible = False
+            endOfMonthCheckBox.Checked = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The reminder that the form describes: a variable date, else a date set from the month's
+    ''' end, else a fixed date; its occurrence around today and no postponement.
+    ''' </summary>
+    Private Function reminderFromForm() As remindRecord
+        Dim r As remindRecord
+        Dim d As Date = editReminderDatePicker.Value.Date
+        r.recType = "R"
+        r.Text = editReminderText.Text
+        r.repeat = editReminderRepeatCombo.SelectedIndex
+        r.Year = d.Year
+        If editReminderVariableDateCheckBox.Checked Then
+            r.dateType = 2
+            r.Day = editReminderVariableRankCombo.SelectedIndex
+            r.weekDay = editReminderVariableWeekDayCombo.SelectedIndex
+            r.Month = editReminderVariableMonthCombo.SelectedIndex
+        ElseIf endOfMonthCheckBox.Checked Then
+            r.dateType = 3
+            r.Day = endOfMonthUpDown.Value
+            r.Month = d.Month
+        Else
+            r.dateType = 1
+            r.Day = d.Day
+            r.Month = d.Month
+        End If
+        r.notice = editReminderAdvanceDisplayCount.Value
+        r.recall = editReminderRecallUpDown.Value
+        r.skipUntil = noPostponement
+        r.targetDate = computeReminderTargetDate(r, Now.Date)
+        Return r
+    End Function
+
+    Private Sub saveNewReminder()
+        Dim r As remindRecord = reminderFromForm()
+        r.index = tableReminders.Count
+        tableReminders.Add(r)
+        saveRemindersOnDisk()
+        displayReminders()
+    End Sub
+
+    Private Sub updateReminder()
+        Dim r As remindRecord = reminderFromForm()
+        r.index = selectedReminderIndex
+        tableReminders(selectedReminderIndex) = r
+        saveRemindersOnDisk()
+        displayReminders()
+    End Sub
 End Class
