@@ -23,9 +23,9 @@ Public Class optionsForm
             autorun.SetValue("Ephemeride", appPath)
         Else
             aujourd8.SetValue("Autorun", 0)
-            ' False means no exception when the value is missing; registry value names ignore
-            ' case, so this removes the entry written as "Ephemeride".
-            autorun.DeleteValue("ephemeride", False)
+            ' False means no exception when the value is missing. The name is spelled as it is
+            ' written above: Mono's registry does not ignore the case of value names.
+            autorun.DeleteValue("Ephemeride", False)
         End If
 
         aujourd8.Close()
@@ -49,7 +49,7 @@ Public Class optionsForm
 
         ' The box is ticked only when the Run entry equals the quoted path exactly; a missing
         ' entry or one pointing elsewhere leaves it unticked.
-        If autorun.GetValue("ephemeride") = appPath Then
+        If autorun.GetValue("Ephemeride") = appPath Then
             autorunCheckBox.Checked = True
         Else
             autorunCheckBox.Checked = False
