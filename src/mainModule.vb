@@ -390,7 +390,7 @@ Module mainModule
         For i As Integer = 0 To tableReminders.Count - 1
             Dim r As remindRecord = tableReminders(i)
             Dim x As Date = computeReminderTargetDate(r, selectedDay)
-            If selectedDay < x.AddDays(-r.notice) Then Continue For
+            If selectedDay < x.AddDays(-r.notice) Or selectedDay > x.AddDays(r.recall) Then Continue For
             If r.skipUntil > noPostponement And x < r.skipUntil Then Continue For
             Dim line As String = r.Text
             If r.recType = "B" Then line = "Anniversaire de " & r.Text
