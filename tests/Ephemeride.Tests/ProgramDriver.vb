@@ -95,10 +95,24 @@ Friend Module ProgramDriver
         Return restartProgram()
     End Function
 
+    ''' <summary>Runs a form's handler of an event that a test cannot raise from outside.</summary>
+    Friend Sub raise(ByVal owner As Form, ByVal handler As String, ByVal e As EventArgs)
+        owner.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(owner, New Object() {owner, e})
+    End Sub
+
     ''' <summary>Clicks a grid's row as the user does: it becomes the current row, then the form's handler runs.</summary>
     Friend Sub clickRow(ByVal owner As Form, ByVal grid As DataGridView, ByVal row As Integer)
         grid.CurrentCell = grid.Rows(row).Cells(1)
-        Dim handler As String = grid.Name & "_CellMouseClick"
-        owner.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(owner, New Object() {grid, New DataGridViewCellMouseEventArgs(1, row, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+        raise(owner, grid.Name & "_CellMouseClick", New DataGridViewCellMouseEventArgs(1, row, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+    End Sub
+
+    ''' <summary>The texts of a grid's rows, the blank new row left out.</summary>
+    Friend Function rowTexts(ByVal grid As DataGridView) As List(Of String)
+        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(row) Not row.IsNewRow).Select(Function(row) CStr(row.Cells(1).Value)).ToList()
+    End Function
+
+    ''' <summary>Writes the data file of a returning user: one line a record, fields separated by tabs.</summary>
+    Friend Sub writeData(ByVal name As String, ByVal ParamArray records As String())
+        IO.File.WriteAllLines(dataFile(name), records.Select(Function(record) record.Replace("|", vbTab)))
     End Sub
 End Module
