@@ -27,7 +27,7 @@ Public Class DateRulesTests
     End Sub
 
     Private Function record(ByVal recType As String, ByVal dateType As Byte, ByVal repeat As Byte, ByVal day As Byte, ByVal month As Byte, ByVal year As Integer, Optional ByVal recall As Byte = 0) As remindRecord
-        Dim r As remindRecord
+        Dim r As New remindRecord
         r.recType = recType
         r.dateType = dateType
         r.repeat = repeat
