@@ -92,6 +92,15 @@ Module mainModule
         Return Date.ParseExact(s, "yyyy-MM-dd", Globalization.CultureInfo.InvariantCulture)
     End Function
 
+    ''' <summary>A text on one line of a data file: its backslashes and line breaks written \\, \r and \n.</summary>
+    Private Function fileText(ByVal s As String) As String
+        Return s.Replace("\", "\\").Replace(vbCr, "\r").Replace(vbLf, "\n")
+    End Function
+
+    Private Function readText(ByVal s As String) As String
+        Return Text.RegularExpressions.Regex.Replace(s, "\\([\\rn])", Function(m) If(m.Groups(1).Value = "r", vbCr, If(m.Groups(1).Value = "n", vbLf, "\")))
+    End Function
+
     ''' <summary>The fields of each line of a data file; a missing file has none.</summary>
     Private Function readRecords(ByVal fileName As String) As List(Of String())
         Dim records As New List(Of String())
@@ -142,7 +151,7 @@ Module mainModule
             r.weekDay = f(7)
             r.notice = f(8)
             r.recall = f(9)
-            r.Text = f(10)
+            r.Text = readText(f(10))
             r.targetDate = readDate(f(11))
             r.skipUntil = readDate(f(12))
             tableReminders.Add(r)
@@ -153,7 +162,7 @@ Module mainModule
         Dim lines As New List(Of String)
         For Each r As remindRecord In tableReminders
             lines.Add(Join(New String() {r.index, r.recType, r.dateType, r.Month, r.Day, r.Year, r.repeat, r.weekDay,
-                                         r.notice, r.recall, r.Text, fileDate(r.targetDate), fileDate(r.skipUntil)}, vbTab))
+                                         r.notice, r.recall, fileText(r.Text), fileDate(r.targetDate), fileDate(r.skipUntil)}, vbTab))
         Next
         writeRecords("reminders.txt", lines)
     End Sub
@@ -169,7 +178,7 @@ Module mainModule
             ev.Month = f(4)
             ev.Year = f(5)
             ev.weekDay = f(6)
-            ev.Text = f(7)
+            ev.Text = readText(f(7))
             ev.targetDate = readDate(f(8))
             tableEvents.Add(ev)
         Next
@@ -178,7 +187,7 @@ Module mainModule
     Public Sub saveEventsOnDisk()
         Dim lines As New List(Of String)
         For Each ev As eventRecord In tableEvents
-            lines.Add(Join(New String() {ev.index, ev.recType, ev.dateType, ev.Day, ev.Month, ev.Year, ev.weekDay, ev.Text,
+            lines.Add(Join(New String() {ev.index, ev.recType, ev.dateType, ev.Day, ev.Month, ev.Year, ev.weekDay, fileText(ev.Text),
                                          fileDate(ev.targetDate)}, vbTab))
         Next
         writeRecords("events.txt", lines)
