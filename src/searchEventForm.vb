@@ -248,5 +248,23 @@ Public Class searchEventForm
         ' selectedDay.
         MonthComboBox.SelectedIndex = selectedDay.Month - 1
         DayUpDown.Value = selectedDay.Day
+        If showEOD Then
+            ' The events shown in the main window instead: slot 0 is skipped, entries from 1 on
+            ' are positions in tableEvents.
+            foundRecordsDataGrid.Rows.Clear()
+            For Index As Integer = 1 To displayedEventsIndex.Length - 1
+                Dim aEventRecord As eventRecord = tableEvents(displayedEventsIndex(Index))
+                Dim displayname As String = aEventRecord.Text
+                Select Case aEventRecord.recType
+                    Case "B"
+                        displayname = "Naissance de " & aEventRecord.Text
+                    Case "D"
+                        displayname = "Disparition de " & aEventRecord.Text
+                End Select
+                foundRecordsDataGrid.Rows.Add(New String() {aEventRecord.targetDate, displayname, aEventRecord.index})
+            Next
+            ' Reset so this list appears only for the opening that asked for it.
+            showEOD = False
+        End If
     End Sub
 End Class
