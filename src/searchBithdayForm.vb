@@ -51,12 +51,12 @@ Public Class searchBithdayForm
 
         Dim foundLine() As String = {"", "", ""}
 
-        foundRecordsDataGrid.Rows.Clear()
-
         searchTextBox.Text = ""
-        ' Unchecking raises CheckedChanged, which clears the grid. It has to happen before the
-        ' rows are added.
+        ' Unchecking raises CheckedChanged, which sets the picker back to selectedDay and so can
+        ' fill the grid with that day's entries. The grid is cleared after it, before the rows
+        ' are added.
         searchDateCheckBox.Checked = False
+        foundRecordsDataGrid.Rows.Clear()
 
         For Each thisRecord In tableReminders
             With thisRecord
