@@ -156,6 +156,7 @@ Public Class searchReminderForm
                     remindersListAllButton_Click(sender, e)
                     searchDeleteButton.Enabled = False
                     searchModifButton.Enabled = False
+                    sunButton.Enabled = False
                     searchReminderTextBox.Enabled = True
                     SearchDateCheckBox.Enabled = True
                     remindersListAllButton.Enabled = True
