@@ -86,7 +86,7 @@ Partial Class AboutBox
         Me.MinimizeBox = False
         Me.Name = "AboutBox"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

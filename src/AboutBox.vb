@@ -3,7 +3,7 @@ Public NotInheritable Class AboutBox
     Private Sub AboutBox_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Title, version, copyright and description come from the assembly attributes that the
         ' project file sets.
-        Me.Text = "A propos de " & My.Application.Info.Title
+        Me.Text = "A propos d'" & My.Application.Info.Title
         titleLabel.Text = My.Application.Info.Title
         versionLabel.Text = "Version " & My.Application.Info.Version.ToString
         copyrightLabel.Text = My.Application.Info.Copyright
