@@ -38,7 +38,7 @@ Public Class BirthdayTests
                  startProgram()
                  writeData("reminders.txt", "0|R|1|3|10|2030|0|0|0|0|Pas un anniversaire|2030-03-10|1949-07-26",
                                             "1|B|1|7|26|1949|1|0|0|0|Jean|2000-01-01|1949-07-26",
-                                            "2|B|1|5|2|1990|1|0|0|0|Lucie|2000-01-01|1949-07-26")
+                                            "2|B|1|" & Now.Month & "|" & Now.Day & "|1990|1|0|0|0|Lucie|2000-01-01|1949-07-26")
                  Dim main As mainForm = restartProgram()
                  main.searchBirthdayMenuItem.PerformClick()
                  Dim search As searchBithdayForm = Forms.searchBithdayForm
@@ -56,6 +56,9 @@ Public Class BirthdayTests
 
                  main.searchBirthdayMenuItem.PerformClick()
                  search = Forms.searchBithdayForm
+                 ' After a search on another date, each entry is listed once.
+                 search.searchDateCheckBox.Checked = True
+                 search.DatePicker.Value = Now.Date.AddDays(3)
                  search.ListAllButton.PerformClick()
                  Assert.Equal({"Jean", "Lucie"}, rowTexts(search.foundRecordsDataGrid))
                  clickRow(search, search.foundRecordsDataGrid, 0)

@@ -17,7 +17,7 @@ Public Class EventTests
                  Assert.Equal("", form.eventTextBox.Text)
                  ' The first Monday of March.
                  form.eventTypeComboBox.SelectedIndex = 2
-                 form.eventTextBox.Text = "Carnaval"
+                 form.eventTextBox.Text = "Carnaval" & vbCrLf & "de Dunkerque"
                  form.eventVariableDateCheckBox.Checked = True
                  form.eventRankComboBox.SelectedIndex = 0
                  form.eventWeekdayComboBox.SelectedIndex = 1
@@ -31,7 +31,8 @@ Public Class EventTests
                  Assert.Equal({"1802 : Naissance de Victor Hugo"}, main.eventsTextBox.Lines)
                  main = restartProgram()
                  main.mainDatePicker.Value = #3/1/2027#
-                 Assert.Equal({"Carnaval"}, main.eventsTextBox.Lines)
+                 Assert.Equal({"Carnaval", "de Dunkerque"}, main.eventsTextBox.Lines)
+                 Assert.Equal("Carnaval" & vbCrLf & "de Dunkerque", tableEvents(1).Text)
              End Sub)
     End Sub
 
@@ -72,13 +73,22 @@ Public Class EventTests
         OnUi(Sub()
                  startProgram()
                  writeData("events.txt", "0|D|1|22|5|1885|0|Victor Hugo|2000-01-01",
-                                         "1|E|1|23|5|1900|0|Un autre jour|2000-01-01")
+                                         "1|E|1|23|5|1900|0|Un autre jour|2000-01-01",
+                                         "2|E|2|4|11|0|4|Thanksgiving|2000-01-01")
                  Dim main As mainForm = restartProgram()
                  main.mainDatePicker.Value = #5/22/2027#
                  raise(main, "eventsTextBox_MouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
                  Dim search As searchEventForm = Forms.searchEventForm
                  Assert.True(search.Visible)
                  Assert.Equal({"Disparition de Victor Hugo"}, rowTexts(search.foundRecordsDataGrid))
+                 search.Close()
+
+                 ' A variable date falls on another day each year: the last Thursday of November.
+                 main.mainDatePicker.Value = #11/30/2028#
+                 Assert.Equal({"Thanksgiving"}, main.eventsTextBox.Lines)
+                 raise(main, "eventsTextBox_MouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+                 search = Forms.searchEventForm
+                 Assert.Equal({"Thanksgiving"}, rowTexts(search.foundRecordsDataGrid))
                  search.Close()
 
                  main.mainDatePicker.Value = #5/24/2027#

@@ -10,7 +10,8 @@ Public Class ReminderTests
                  Dim form As editReminderForm = Forms.editReminderForm
                  Assert.False(form.editReminderSaveButton.Enabled)
                  Assert.Equal(#3/10/2027#, form.editReminderDatePicker.Value.Date)
-                 form.editReminderText.Text = "Réviser la voiture"
+                 ' Ctrl+Enter puts a line break in the text.
+                 form.editReminderText.Text = "Réviser la voiture" & vbCrLf & "et les pneus"
                  form.editReminderRepeatCombo.SelectedIndex = 1
                  form.editReminderAdvanceDisplayCount.Value = 2
                  answer(MsgBoxResult.No)
@@ -19,14 +20,15 @@ Public Class ReminderTests
                  Dim r As remindRecord = tableReminders.Single()
                  Assert.Equal({"R", "1", "10", "3", "2027", "1", "2"}, New String() {r.recType, r.dateType, r.Day, r.Month, r.Year, r.repeat, r.notice})
                  Assert.Contains("Réviser la voiture", IO.File.ReadAllText(dataFile("reminders.txt")))
-                 Assert.Equal({"Réviser la voiture"}, main.RemindersTextBox.Lines)
+                 Assert.Equal({"Réviser la voiture", "et les pneus"}, main.RemindersTextBox.Lines)
                  main.mainDatePicker.Value = #3/8/2027#
-                 Assert.Equal({"10/03 : Réviser la voiture"}, main.RemindersTextBox.Lines)
+                 Assert.Equal({"10/03 : Réviser la voiture", "et les pneus"}, main.RemindersTextBox.Lines)
 
                  ' Closed and started again, the program still has it.
                  main = restartProgram()
                  main.mainDatePicker.Value = #3/10/2028#
-                 Assert.Equal({"Réviser la voiture"}, main.RemindersTextBox.Lines)
+                 Assert.Equal({"Réviser la voiture", "et les pneus"}, main.RemindersTextBox.Lines)
+                 Assert.Equal("Réviser la voiture" & vbCrLf & "et les pneus", tableReminders.Single().Text)
              End Sub)
     End Sub
 
@@ -59,7 +61,8 @@ Public Class ReminderTests
                  answer(MsgBoxResult.No)
                  form.editReminderSaveButton.PerformClick()
 
-                 Assert.Equal({"2|2|3|0", "3|2|0|12"}, tableReminders.Select(Function(r) Join(New String() {r.dateType, r.Day, r.weekDay, r.Month}, "|")))
+                 ' "Chaque mois" repeats every month.
+                 Assert.Equal({"2|2|3|0|2", "3|2|0|12|2"}, tableReminders.Select(Function(r) Join(New String() {r.dateType, r.Day, r.weekDay, r.Month, r.repeat}, "|")))
                  Assert.Equal(2, IO.File.ReadAllLines(dataFile("reminders.txt")).Length)
                  main.mainDatePicker.Value = #1/20/2027#
                  Assert.Equal({"Réunion"}, main.RemindersTextBox.Lines)
