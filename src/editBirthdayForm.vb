@@ -114,7 +114,7 @@ Public Class editBirthdayForm
             Else
                 unknownBirthYearCheckBox.Enabled = True
                 ' Switching back to a birthday while editing restores the stored year instead of
-                ' selectedDay's year.
+                ' selectedDay's year, or 0 when it is unknown (0 or less).
                 If tableReminders(selectedReminderIndex).year > 0 Then
                     unknownBirthYearCheckBox.Checked = False
                     YearUpDown.Minimum = 1
@@ -123,7 +123,7 @@ Public Class editBirthdayForm
                 Else
                     unknownBirthYearCheckBox.Checked = True
                     YearUpDown.Minimum = 0
-                    YearUpDown.Value = CDec(tableReminders(selectedReminderIndex).year)
+                    YearUpDown.Value = 0
                     YearUpDown.Enabled = False
                 End If
             End If

@@ -34,7 +34,8 @@ Public Class searchBithdayForm
 
         Else
             DatePicker.Enabled = False
-            DatePicker.Value = selectedDay
+            ' Back to the day that Load shows: selectedDay, or today when it is earlier.
+            DatePicker.Value = If(selectedDay < DatePicker.MinDate, DatePicker.MinDate, selectedDay)
             searchTextBox.Enabled = True
             If Len(Trim(searchTextBox.Text)) > 1 Then
                 searchButton.Enabled = True

@@ -70,6 +70,32 @@ Public Class BirthdayTests
     End Sub
 
     <Fact>
+    Public Sub ABirthdayOfUnknownYearSwitchedToAnotherEventAndBack()
+        OnUi(Sub()
+                 startProgram()
+                 ' A year below 0 is an unknown year too.
+                 writeData("reminders.txt", "0|B|1|7|26|-1|1|0|0|0|Jean|2000-01-01|1949-07-26")
+                 Dim main As mainForm = restartProgram()
+                 ' Searching by date from a day before today, then back to the words.
+                 main.mainDatePicker.Value = Now.Date.AddDays(-1)
+                 main.searchBirthdayMenuItem.PerformClick()
+                 Dim search As searchBithdayForm = Forms.searchBithdayForm
+                 search.searchDateCheckBox.Checked = True
+                 search.searchDateCheckBox.Checked = False
+                 Assert.True(search.searchTextBox.Enabled)
+                 search.ListAllButton.PerformClick()
+                 clickRow(search, search.foundRecordsDataGrid, 0)
+                 search.searchModifButton.PerformClick()
+                 Dim edit As editBirthdayForm = Forms.editBirthdayForm
+                 Assert.True(edit.unknownBirthYearCheckBox.Checked)
+                 edit.otherEventRadioButton.Checked = True
+                 edit.birthdayRadioButton.Checked = True
+                 Assert.True(edit.unknownBirthYearCheckBox.Checked)
+                 Assert.Equal(0D, edit.YearUpDown.Value)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AnUndatedAnniversaryCanBeTurnedIntoAReminder()
         OnUi(Sub()
                  startProgram()
