@@ -41,6 +41,8 @@ Public Class editReminderForm
     Private Sub editReminderRepeatCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles editReminderRepeatCombo.SelectedIndexChanged
         checkValidEndOfMonth()
         updateNoticeRecallMax()
+        ' With a variable date the repeat follows the month, so the chosen month stays.
+        If editReminderVariableDateCheckBox.Checked Then Exit Sub
         Select Case editReminderRepeatCombo.SelectedIndex
             Case 0, 1
                 'une fois ou chaque annee
@@ -118,6 +120,8 @@ Public Class editReminderForm
     End Sub
 
     Private Sub editReminderVariableMonthCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles editReminderVariableMonthCombo.SelectedIndexChanged
+        ' The locked repeat list follows the month, as when the variable date is ticked.
+        If editReminderVariableDateCheckBox.Checked Then editReminderRepeatCombo.SelectedIndex = If(editReminderVariableMonthCombo.SelectedIndex = 0, 2, 1)
         updateNoticeRecallMax()
     End Sub
 
@@ -127,7 +131,7 @@ Public Class editReminderForm
         Dim d As Byte = Date.DaysInMonth(y, m) - endOfMonthUpDown.Value
         ' This is the day that lies endOfMonthUpDown days before the month's end. With 31 days and
         ' a value of 2, that gives the 29th.
-        editReminderDatePicker.Value = CDate(d & "/" & m & "/" & y)
+        editReminderDatePicker.Value = DateSerial(y, m, d)
     End Sub
 
     ''' <summary>

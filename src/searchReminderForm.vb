@@ -306,11 +306,11 @@ Public Class searchReminderForm
         Dim reply As MsgBoxResult
         ' This date is the "no postponement" marker; any later skipUntil means a postponement is
         ' set.
-        If reminder.skipUntil > CDate("26/07/1949") Then
+        If reminder.skipUntil > noPostponement Then
 
             reply = MsgBox("Ce pense-bête avait été marqué pour ne plus s'afficher avant la prochaine échéance du " & CStr(reminder.skipUntil) & ". Voulez-vous annuler ce report?", MsgBoxStyle.YesNo)
             If reply = MsgBoxResult.Yes Then
-                reminder.skipUntil = CDate("26/07/1949")
+                reminder.skipUntil = noPostponement
                 ' Forces the save below. Answering No leaves reply at No, so nothing is written.
                 reply = MsgBoxResult.Ok
             End If

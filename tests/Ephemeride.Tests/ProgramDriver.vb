@@ -52,6 +52,17 @@ Friend Module ProgramDriver
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
+    ''' <summary>Runs steps on a machine whose culture writes dates month first.</summary>
+    Friend Sub monthFirst(ByVal steps As Action)
+        Dim culture As Globalization.CultureInfo = Thread.CurrentThread.CurrentCulture
+        Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            steps()
+        Finally
+            Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
     ''' <summary>The answers to give, in order, to the next message boxes.</summary>
     Friend Sub answer(ByVal ParamArray results As MsgBoxResult())
         For Each result As MsgBoxResult In results

@@ -43,6 +43,12 @@ Public Class ReminderTests
                  form.editReminderText.Text = "Réunion"
                  form.editReminderVariableDateCheckBox.Checked = True
                  Assert.Equal({2, 3, 12}, {form.editReminderVariableRankCombo.SelectedIndex, form.editReminderVariableWeekDayCombo.SelectedIndex, form.editReminderVariableMonthCombo.SelectedIndex})
+                 ' The locked repeat list follows the month: every year for a named month.
+                 Assert.Equal(1, form.editReminderRepeatCombo.SelectedIndex)
+                 form.editReminderVariableMonthCombo.SelectedIndex = 0
+                 Assert.Equal(2, form.editReminderRepeatCombo.SelectedIndex)
+                 form.editReminderVariableMonthCombo.SelectedIndex = 3
+                 Assert.Equal({1, 3}, {form.editReminderRepeatCombo.SelectedIndex, form.editReminderVariableMonthCombo.SelectedIndex})
                  form.editReminderVariableMonthCombo.SelectedIndex = 0
                  answer(MsgBoxResult.Yes)
                  form.editReminderSaveButton.PerformClick()
@@ -82,6 +88,9 @@ Public Class ReminderTests
                  form.editReminderDatePicker.Value = #12/21/2026#
                  Assert.True(form.endOfMonthBox.Visible)
                  form.endOfMonthCheckBox.Checked = True
+                 ' Three days before the end, whatever order the machine writes dates in.
+                 monthFirst(Sub() form.endOfMonthUpDown.Value = 3)
+                 Assert.Equal(#12/28/2026#, form.editReminderDatePicker.Value.Date)
                  ' Once or every week, or a variable date: hidden and unticked.
                  form.editReminderRepeatCombo.SelectedIndex = 3
                  Assert.False(form.endOfMonthBox.Visible)
@@ -196,10 +205,20 @@ Public Class ReminderTests
                  search.remindersListAllButton.PerformClick()
                  clickRow(search, search.foundRemindersDataGrid, 0)
                  answer(MsgBoxResult.Yes)
-                 search.sunButton.PerformClick()
+                 monthFirst(AddressOf search.sunButton.PerformClick)
                  Assert.Contains("annuler ce report", messages.Last())
                  Assert.Equal(noPostponement, tableReminders(0).skipUntil)
                  Assert.Equal({"Sortir les poubelles"}, main.RemindersTextBox.Lines)
+
+                 ' Deleted, and more to change: nothing is selected, so nothing can be postponed.
+                 main.searchReminderMenuItem.PerformClick()
+                 search = Forms.searchReminderForm
+                 search.remindersListAllButton.PerformClick()
+                 clickRow(search, search.foundRemindersDataGrid, 0)
+                 answer(MsgBoxResult.Yes, MsgBoxResult.Yes)
+                 search.searchDeleteButton.PerformClick()
+                 Assert.Empty(tableReminders)
+                 Assert.False(search.sunButton.Enabled)
              End Sub)
     End Sub
 
