@@ -69,7 +69,9 @@ Public Class mainForm
 
     Private Sub dateUpDown_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dateUpDown.MouseWheel
         ' Moves two days per wheel notch, in the opposite direction to the picker's own wheel
-        ' handler. Wheel up goes back.
+        ' handler. Wheel up goes back. Handled keeps the stepper's own wheel handling from also
+        ' stepping its value.
+        CType(e, HandledMouseEventArgs).Handled = True
         If e.Delta > 0 Then
             mainDatePicker.Value = mainDatePicker.Value.AddDays(-2)
 

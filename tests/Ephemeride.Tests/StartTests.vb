@@ -37,8 +37,11 @@ Public Class StartTests
                  Assert.Equal(#9/29/2013#, selectedDay)
                  raise(main, "mainDatePicker_MouseWheel", New MouseEventArgs(MouseButtons.None, 0, 0, 0, 120))
                  Assert.Equal(#9/30/2013#, selectedDay)
-                 raise(main, "dateUpDown_MouseWheel", New MouseEventArgs(MouseButtons.None, 0, 0, 0, 120))
+                 ' The stepper's own wheel handling is left out, so the move stays two days back.
+                 Dim wheel As New HandledMouseEventArgs(MouseButtons.None, 0, 0, 0, 120)
+                 raise(main, "dateUpDown_MouseWheel", wheel)
                  Assert.Equal(#9/28/2013#, selectedDay)
+                 Assert.True(wheel.Handled)
              End Sub)
     End Sub
 
