@@ -11,8 +11,9 @@ Public Class optionsForm
 
     Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
         ' Creates the key with Autorun set to 1 when it is absent, so the writable open below does
-        ' not return Nothing.
-        If My.Computer.Registry.CurrentUser.OpenSubKey("Software\Aujourd8") Is Nothing Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Aujourd8", "Autorun", 1)
+        ' not return Nothing; the key opened to check is closed.
+        aujourd8 = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Aujourd8")
+        If aujourd8 Is Nothing Then My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Aujourd8", "Autorun", 1) Else aujourd8.Close()
 
         aujourd8 = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Aujourd8", True)
 
