@@ -233,8 +233,6 @@ Public Class editReminderForm
             r.Day = editReminderVariableRankCombo.SelectedIndex
             r.weekDay = editReminderVariableWeekDayCombo.SelectedIndex
             r.Month = editReminderVariableMonthCombo.SelectedIndex
-            ' "Chaque mois" repeats every month, a named month every year.
-            r.repeat = If(r.Month = 0, 2, 1)
         ElseIf endOfMonthCheckBox.Checked Then
             r.dateType = 3
             r.Day = endOfMonthUpDown.Value
