@@ -39,7 +39,7 @@ Public Class mainForm
     End Sub
 
     Private Sub searchBirthdayMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles searchBirthdayMenuItem.Click
-        searchBithdayForm.Show()
+        searchBirthdayForm.Show()
     End Sub
 
     Private Sub searchEventMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles searchEventMenuItem.Click

@@ -166,7 +166,7 @@ Public Class searchReminderForm
             Else
                 reply = MsgBox("L'anniversaire a bien été supprimé." & vbCrLf & "Voulez-vous modifier ou supprimer d'autres anniversaires?", MsgBoxStyle.YesNo)
                 If reply = MsgBoxResult.Yes Then
-                    searchBithdayForm.Show()
+                    searchBirthdayForm.Show()
                 End If
                 Close()
             End If

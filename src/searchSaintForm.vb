@@ -1,7 +1,7 @@
 Public Class searchSaintForm
     Private foundIndex As Integer
     Private searchIndex As Integer
-    Private Sub TextBox1_TextChanged(sender As System.Object, e As System.EventArgs) Handles displayTextBox.TextChanged
+    Private Sub displayTextBox_TextChanged(sender As System.Object, e As System.EventArgs) Handles displayTextBox.TextChanged
         If Trim(displayTextBox.Text) = tableSaints(foundIndex).Text Then
             ModifButton.Enabled = False
         Else

@@ -41,7 +41,7 @@ Public Class BirthdayTests
                                             "2|B|1|" & Now.Month & "|" & Now.Day & "|1990|1|0|0|0|Lucie|2000-01-01|1949-07-26")
                  Dim main As mainForm = restartProgram()
                  main.searchBirthdayMenuItem.PerformClick()
-                 Dim search As searchBithdayForm = Forms.searchBithdayForm
+                 Dim search As searchBirthdayForm = Forms.searchBirthdayForm
                  search.searchTextBox.Text = "jea"
                  search.searchButton.PerformClick()
                  Assert.Equal({"Jean"}, rowTexts(search.foundRecordsDataGrid))
@@ -55,7 +55,7 @@ Public Class BirthdayTests
                  Assert.Equal(2, tableReminders(1).recall)
 
                  main.searchBirthdayMenuItem.PerformClick()
-                 search = Forms.searchBithdayForm
+                 search = Forms.searchBirthdayForm
                  ' After a search on another date, each entry is listed once.
                  search.searchDateCheckBox.Checked = True
                  search.DatePicker.Value = Now.Date.AddDays(3)
@@ -79,7 +79,7 @@ Public Class BirthdayTests
                  ' Searching by date from a day before today, then back to the words.
                  main.mainDatePicker.Value = Now.Date.AddDays(-1)
                  main.searchBirthdayMenuItem.PerformClick()
-                 Dim search As searchBithdayForm = Forms.searchBithdayForm
+                 Dim search As searchBirthdayForm = Forms.searchBirthdayForm
                  search.searchDateCheckBox.Checked = True
                  search.searchDateCheckBox.Checked = False
                  Assert.True(search.searchTextBox.Enabled)
@@ -102,7 +102,7 @@ Public Class BirthdayTests
                  writeData("reminders.txt", "0|E|1|6|21|0|1|0|0|0|Fête de la musique|2000-01-01|1949-07-26")
                  Dim main As mainForm = restartProgram()
                  main.searchBirthdayMenuItem.PerformClick()
-                 Dim search As searchBithdayForm = Forms.searchBithdayForm
+                 Dim search As searchBirthdayForm = Forms.searchBirthdayForm
                  search.ListAllButton.PerformClick()
                  clickRow(search, search.foundRecordsDataGrid, 0)
                  answer(MsgBoxResult.Yes)

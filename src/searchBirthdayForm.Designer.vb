@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class searchBithdayForm
+Partial Class searchBirthdayForm
     Inherits System.Windows.Forms.Form
 
     'Form remplace la méthode Dispose pour nettoyer la liste des composants.
@@ -177,7 +177,7 @@ Partial Class searchBithdayForm
         Me.searchDateCheckBox.Text = "Ou rechercher la prochaine date d'affichage"
         Me.searchDateCheckBox.UseVisualStyleBackColor = True
         '
-        'searchBithdayForm
+        'searchBirthdayForm
         '
         Me.AcceptButton = Me.searchButton
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -196,7 +196,7 @@ Partial Class searchBithdayForm
         Me.Controls.Add(Me.searchTextBox)
         Me.Controls.Add(Me.Label44)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
-        Me.Name = "searchBithdayForm"
+        Me.Name = "searchBirthdayForm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Rechercher un anniversaire"
         CType(Me.foundRecordsDataGrid, System.ComponentModel.ISupportInitialize).EndInit()

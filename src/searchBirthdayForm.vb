@@ -1,10 +1,10 @@
-Public Class searchBithdayForm
+Public Class searchBirthdayForm
 
     Private Sub abortButton_Click(sender As System.Object, e As System.EventArgs) Handles abortButton.Click
         Me.Close()
     End Sub
 
-    Private Sub searchBithdayForm_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub searchBirthdayForm_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' Value is set before MinDate, so a selectedDay earlier than today is raised to today.
         ' Setting Value also raises ValueChanged, which fills the grid through dateChange.
         Me.DatePicker.Value = selectedDay
