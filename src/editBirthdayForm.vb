@@ -53,7 +53,7 @@ Public Class editBirthdayForm
                 ' its handler, which zeroes and disables the year.
                 If r.Year > 0 Then
                     unknownBirthYearCheckBox.Checked = False
-                    YearUpDown.Value = CDec(r.Year)
+                    YearUpDown.Value = r.Year
                 Else
                     unknownBirthYearCheckBox.Checked = True
                 End If
@@ -63,13 +63,13 @@ Public Class editBirthdayForm
                 otherEventRadioButton.Checked = True
                 If r.Year > 0 Then
                     unknownBirthYearCheckBox.Checked = False
-                    YearUpDown.Value = CDec(r.Year)
+                    YearUpDown.Value = r.Year
                 Else
                     unknownBirthYearCheckBox.Checked = True
                 End If
             End If
-            NoticeUpDown.Value = CDec(r.notice)
-            RecallUpDown.Value = CDec(r.recall)
+            NoticeUpDown.Value = r.notice
+            RecallUpDown.Value = r.recall
         End If
     End Sub
 
@@ -83,7 +83,7 @@ Public Class editBirthdayForm
         Else
             YearUpDown.Enabled = True
             YearUpDown.Minimum = 1
-            YearUpDown.Value = CDec(selectedDay.Year)
+            YearUpDown.Value = selectedDay.Year
         End If
     End Sub
 
@@ -118,7 +118,7 @@ Public Class editBirthdayForm
                 If tableReminders(selectedReminderIndex).year > 0 Then
                     unknownBirthYearCheckBox.Checked = False
                     YearUpDown.Minimum = 1
-                    YearUpDown.Value = CDec(tableReminders(selectedReminderIndex).year)
+                    YearUpDown.Value = tableReminders(selectedReminderIndex).year
                     YearUpDown.Enabled = True
                 Else
                     unknownBirthYearCheckBox.Checked = True

@@ -16,7 +16,6 @@ Public Class searchBirthdayForm
         foundRecordsDataGrid.Rows.Clear()
         Call dateChange()
 
-        Exit Sub
 
     End Sub
 
@@ -43,14 +42,13 @@ Public Class searchBirthdayForm
                 searchButton.Enabled = False
             End If
         End If
-        Exit Sub
 
     End Sub
 
     Private Sub ListAllButton_Click(sender As System.Object, e As System.EventArgs) Handles ListAllButton.Click
-        Dim thisRecord As remindRecord = Nothing
+        Dim thisRecord As remindRecord
 
-        Dim foundLine() As String = {"", "", ""}
+        Dim foundLine() As String
 
         searchTextBox.Text = ""
         ' Unchecking raises CheckedChanged, which sets the picker back to selectedDay and so can
@@ -64,7 +62,7 @@ Public Class searchBirthdayForm
                 If .rectype = "B" Or .rectype = "E" Then
                     ReDim foundLine(2)
                     foundLine(0) = CStr(.targetDate)
-                    foundLine(1) = CStr(.Text)
+                    foundLine(1) = .Text
                     ' The hidden third column holds the entry's position in tableReminders, which
                     ' is read back when a row is clicked.
                     foundLine(2) = CStr(.index)
@@ -75,7 +73,6 @@ Public Class searchBirthdayForm
 
         Next
 
-        Exit Sub
 
     End Sub
 
@@ -85,7 +82,6 @@ Public Class searchBirthdayForm
         Else
             searchButton.Enabled = False
         End If
-        Exit Sub
 
     End Sub
 
@@ -114,7 +110,6 @@ Public Class searchBirthdayForm
             editBirthdayForm.Show()
         End If
         Me.Close()
-        Exit Sub
 
     End Sub
 
@@ -143,8 +138,8 @@ Public Class searchBirthdayForm
     End Sub
 
     Private Sub searchButton_Click(sender As System.Object, e As System.EventArgs) Handles searchButton.Click
-        Dim thisRecord As remindRecord = Nothing
-        Dim foundLine() As String = {"", "", ""}
+        Dim thisRecord As remindRecord
+        Dim foundLine() As String
 
         Dim thatDay As Date
 
@@ -161,7 +156,7 @@ Public Class searchBirthdayForm
                         If thatDay.Day = .targetDate.Day And thatDay.Month = .targetDate.Month Then
                             ReDim foundLine(2)
                             foundLine(0) = CStr(.targetDate)
-                            foundLine(1) = CStr(.Text)
+                            foundLine(1) = .Text
                             foundLine(2) = CStr(.index)
                             foundRecordsDataGrid.Rows.Add(foundLine)
                         End If
@@ -179,7 +174,7 @@ Public Class searchBirthdayForm
                         If InStr(.Text.ToLower(), searchTextBox.Text.ToLower()) > 0 Then
                             ReDim foundLine(2)
                             foundLine(0) = CStr(.targetDate)
-                            foundLine(1) = CStr(.Text)
+                            foundLine(1) = .Text
                             foundLine(2) = CStr(.index)
                             foundRecordsDataGrid.Rows.Add(foundLine)
                         End If
@@ -189,7 +184,6 @@ Public Class searchBirthdayForm
 
 
         End If
-        Exit Sub
 
     End Sub
 
@@ -214,7 +208,6 @@ Public Class searchBirthdayForm
                 Me.Close()
             End If
         End If
-        Exit Sub
     End Sub
 
 
@@ -223,8 +216,8 @@ Public Class searchBirthdayForm
         Dim thisDay As Date
         Dim beginDate As Date
         Dim endDate As Date
-        Dim thisRecord As remindRecord = Nothing
-        Dim foundLine() As String = {"", "", ""}
+        Dim thisRecord As remindRecord
+        Dim foundLine() As String
 
 
         Dim thisRemind As String = ""

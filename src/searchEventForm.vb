@@ -7,7 +7,6 @@ Public Class searchEventForm
         Dim selectSearchArray() As String
         Dim displayname As String
         Dim aEventRecord As New eventRecord
-        selectSearchArray = New String() {"", "", ""}
         SearchDateCheckBox.Checked = False
         foundRecordsDataGrid.Rows.Clear()
         foundRecordsDataGrid.ReadOnly = False
@@ -49,7 +48,6 @@ Public Class searchEventForm
         Dim aEventRecord As New eventRecord
 
         foundRecordsDataGrid.Rows.Clear()
-        selectSearchArray = New String() {"", "", ""}
         words = New String() {}
         Dim testedWord As String
 
@@ -221,7 +219,6 @@ Public Class searchEventForm
         Dim aEventRecord As New eventRecord
 
         foundRecordsDataGrid.Rows.Clear()
-        selectSearchArray = New String() {"", "", ""}
 
         For Each aEventRecord In tableEvents
             ' Entries of every year match the chosen day and month.

@@ -7,11 +7,7 @@ Public Class searchReminderForm
     Private Sub searchButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles searchButton.Click
         foundRemindersDataGrid.Rows.Clear()
 
-        Dim notfoundReminderLine(2) As String
-        notfoundReminderLine(0) = ""
-        notfoundReminderLine(1) = ""
-        notfoundReminderLine(2) = ""
-        Dim foundReminderLine As String() = notfoundReminderLine
+        Dim foundReminderLine As String()
 
         Dim searchedWords As String() = {}
         Dim workingString As String = Trim(searchReminderTextBox.Text)
@@ -67,11 +63,7 @@ Public Class searchReminderForm
     End Sub
 
     Private Sub remindersListAllButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles remindersListAllButton.Click
-        Dim notfoundReminderLine(2) As String
-        notfoundReminderLine(0) = ""
-        notfoundReminderLine(1) = ""
-        notfoundReminderLine(2) = ""
-        Dim foundReminderLine As String() = notfoundReminderLine
+        Dim foundReminderLine As String()
         foundRemindersDataGrid.Rows.Clear()
         For Each sourceRecord As remindRecord In tableReminders
             If sourceRecord.rectype = "R" Then
@@ -207,11 +199,7 @@ Public Class searchReminderForm
         dateUpDown.Enabled = False
         remindersListAllButton.Enabled = True
         If showROD Then
-            Dim notfoundReminderLine(2) As String
-            notfoundReminderLine(0) = ""
-            notfoundReminderLine(1) = ""
-            notfoundReminderLine(2) = ""
-            Dim foundReminderLine As String() = notfoundReminderLine
+            Dim foundReminderLine As String()
             ' Clears any rows the ValueChanged handler added when the picker was set at the top of
             ' Load.
             foundRemindersDataGrid.Rows.Clear()
@@ -236,11 +224,7 @@ Public Class searchReminderForm
     Private Sub dateChange()
         foundRemindersDataGrid.Rows.Clear()
 
-        Dim notfoundReminderLine(2) As String
-        notfoundReminderLine(0) = ""
-        notfoundReminderLine(1) = ""
-        notfoundReminderLine(2) = ""
-        Dim foundReminderLine As String() = notfoundReminderLine
+        Dim foundReminderLine As String()
 
         For Each sourceRecord As remindRecord In tableReminders
             If sourceRecord.rectype = "R" Then
