@@ -109,7 +109,7 @@ Public Class searchSaintForm
 
         ' Scans indexes 0 to 365 from searchIndex, so "Suivant" resumes after the last hit. With
         ' no further match the display stays unchanged.
-        While i <= 365
+        While i <= tableSaints.Length - 1
 
             If InStr(tableSaints(i).Text.ToLower, Trim(searchTextBox.Text.ToLower)) > 0 Then
                 searchIndex = i
